@@ -1,0 +1,1 @@
+Placeholder for the PlotCalc macro file; the real PlotCalc.gms is not in this repository.
