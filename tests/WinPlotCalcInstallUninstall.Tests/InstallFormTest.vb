@@ -11,6 +11,7 @@ Public MustInherit Class InstallFormTest
     Implements IDisposable
     Protected ReadOnly UsersFolder As String = Path.GetDirectoryName(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile))
     Protected Form As InstallForm
+    Protected ReadOnly PlotCalc As Byte() = WinPlotCalc_InstallUninstall.My.Resources.PlotCalc
 
     Protected Sub New()
         If Directory.Exists(UsersFolder) Then Directory.Delete(UsersFolder, True)

@@ -6,8 +6,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub LoadShowsARowPerEditorVersionWithTheFoundUsersRowsEnabled()
-        File.WriteAllBytes(Gms("alice", "CorelDRAW Graphics Suite 2020") & "/PlotCalc.gms", WinPlotCalc_InstallUninstall.My.Resources.PlotCalc)
-        File.WriteAllBytes(Gms("bob", "CorelDRAW Technical Suite X8") & "/PlotCalc.gms", New Byte(WinPlotCalc_InstallUninstall.My.Resources.PlotCalc.Length) {})
+        File.WriteAllBytes(Gms("alice", "CorelDRAW Graphics Suite 2020") & "/PlotCalc.gms", PlotCalc)
+        File.WriteAllBytes(Gms("bob", "CorelDRAW Technical Suite X8") & "/PlotCalc.gms", New Byte(PlotCalc.Length) {})
         LoadForm()
 
         Assert.True(Form.IsInitialized)
