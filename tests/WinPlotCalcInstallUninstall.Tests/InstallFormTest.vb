@@ -12,6 +12,7 @@ Public MustInherit Class InstallFormTest
     Protected ReadOnly UsersFolder As String = Path.GetDirectoryName(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile))
     Protected Form As InstallForm
     Protected ReadOnly PlotCalc As Byte() = WinPlotCalc_InstallUninstall.My.Resources.PlotCalc
+    Protected ReadOnly OtherSize As Byte() = New Byte(PlotCalc.Length) {}
 
     Protected Sub New()
         If Directory.Exists(UsersFolder) Then Directory.Delete(UsersFolder, True)
@@ -19,9 +20,11 @@ Public MustInherit Class InstallFormTest
         Directory.CreateDirectory(UsersFolder & "/bob")
     End Sub
 
-    ''' <summary>Makes a user's GMS folder for an editor folder and returns its path.</summary>
-    Protected Function Gms(User As String, EditorFolder As String) As String
-        Return Directory.CreateDirectory(UsersFolder & "/" & User & "/AppData/Roaming/Corel/" & EditorFolder & "/Draw/GMS").FullName
+    ''' <summary>Writes a user's PlotCalc.gms for an editor folder and returns its GMS folder.</summary>
+    Protected Function WriteGms(User As String, EditorFolder As String, Bytes As Byte()) As String
+        Dim Gms = Directory.CreateDirectory(UsersFolder & "/" & User & "/AppData/Roaming/Corel/" & EditorFolder & "/Draw/GMS").FullName
+        File.WriteAllBytes(Gms & "/PlotCalc.gms", Bytes)
+        Return Gms
     End Function
 
     Protected Sub LoadForm()

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports WinPlotCalc_InstallUninstall
 
 Public Class LanguageTests
@@ -6,8 +5,8 @@ Public Class LanguageTests
 
     <Fact>
     Public Sub ChoosingALanguageRelabelsTheWindowAndTheShownRows()
-        File.WriteAllBytes(Gms("alice", "CorelDRAW Graphics Suite 2020") & "/PlotCalc.gms", PlotCalc)
-        File.WriteAllBytes(Gms("bob", "CorelDRAW Technical Suite X8") & "/PlotCalc.gms", New Byte(PlotCalc.Length) {})
+        WriteGms("alice", "CorelDRAW Graphics Suite 2020", PlotCalc)
+        WriteGms("bob", "CorelDRAW Technical Suite X8", OtherSize)
         LoadForm()
         Dim Hidden = Row("bob", "CorelDRAW Graphics Suite 2020")
         Dim HiddenUserLabel = Hidden.Controls(4).Text

@@ -21,12 +21,10 @@ Public Class RowTests
 
     <Fact>
     Public Sub UntickingRemovesPlotCalcAndAsksAboutUserDataOnlyWhenItIsThere()
-        Dim AliceGms = Gms("alice", "CorelDRAW Graphics Suite 2020")
-        File.WriteAllBytes(AliceGms & "/PlotCalc.gms", PlotCalc)
+        Dim AliceGms = WriteGms("alice", "CorelDRAW Graphics Suite 2020", PlotCalc)
         File.WriteAllText(AliceGms & "/plotcalc_userdata.bin", "settings")
         Directory.CreateDirectory(AliceGms & "/icons")
-        Dim BobGms = Gms("bob", "CorelDRAW Technical Suite X8")
-        File.WriteAllBytes(BobGms & "/PlotCalc.gms", New Byte(PlotCalc.Length) {})
+        Dim BobGms = WriteGms("bob", "CorelDRAW Technical Suite X8", OtherSize)
         LoadForm()
         Dim Bob = Row("bob", "CorelDRAW Technical Suite X8")
         Using Answerer As New MessageBoxAnswerer(DialogResult.Yes)
@@ -43,8 +41,7 @@ Public Class RowTests
 
     <Fact>
     Public Sub ReplaceWritesPlotCalcOverAFileOfAnotherSize()
-        Dim BobGms = Gms("bob", "CorelDRAW Technical Suite X8")
-        File.WriteAllBytes(BobGms & "/PlotCalc.gms", New Byte(PlotCalc.Length) {})
+        Dim BobGms = WriteGms("bob", "CorelDRAW Technical Suite X8", OtherSize)
         LoadForm()
         Dim Replacing = Row("bob", "CorelDRAW Technical Suite X8")
         CType(Replacing.Controls(6), Button).PerformClick()

@@ -6,8 +6,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub LoadShowsARowPerEditorVersionWithTheFoundUsersRowsEnabled()
-        File.WriteAllBytes(Gms("alice", "CorelDRAW Graphics Suite 2020") & "/PlotCalc.gms", PlotCalc)
-        File.WriteAllBytes(Gms("bob", "CorelDRAW Technical Suite X8") & "/PlotCalc.gms", New Byte(PlotCalc.Length) {})
+        WriteGms("alice", "CorelDRAW Graphics Suite 2020", PlotCalc)
+        WriteGms("bob", "CorelDRAW Technical Suite X8", OtherSize)
         LoadForm()
 
         Assert.True(Form.IsInitialized)
@@ -22,7 +22,7 @@ Public Class StartTests
         Assert.True(NeedReplace.Visible And NeedReplace.Enabled)
         Assert.Equal(CheckState.Indeterminate, CType(NeedReplace.Controls(0), CheckBox).CheckState)
         Assert.True(NeedReplace.Controls(6).Visible)
-        Dim NotFound = Form.PanelsForGraphicEditors.Where(Function(p) p.NameFolder = "CorelDRAW Graphics Suite X7" AndAlso p.Visible).Single()
+        Dim NotFound = Form.PanelsForGraphicEditors.Single(Function(p) p.NameFolder = "CorelDRAW Graphics Suite X7" AndAlso p.Visible)
         Assert.Equal(Form.UsersFolders(0), NotFound.UserFolder)
         Assert.False(NotFound.Enabled)
         Assert.Equal(Localization.Lang("PanelPlus.New.NotDetected"), NotFound.Controls(3).Text)
