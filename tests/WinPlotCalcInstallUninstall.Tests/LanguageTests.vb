@@ -34,13 +34,17 @@ Public Class LanguageTests
         Localization.EN()
         Dim Keys = Localization.Lang.Keys.OrderBy(Function(k) k).ToList()
         Assert.Equal(18, Form.ComboBox1.Items.Count)
+        Dim Notes As New List(Of String)
         ' A language sub whose count differs from Capacity shows a message box.
         Using Answerer As New MessageBoxAnswerer(DialogResult.OK)
             For Each Language In Form.ComboBox1.Items
                 Form.ComboBox1.SelectedItem = Language
                 Assert.Equal(Keys, Localization.Lang.Keys.OrderBy(Function(k) k).ToList())
+                Notes.Add(Form.Label9.Text)
             Next
             Assert.Equal(0, Answerer.Count)
         End Using
+        ' Each language shows its own texts, not a copy of another language's.
+        Assert.Equal(Notes.Count, Notes.Distinct().Count())
     End Sub
 End Class
