@@ -34,6 +34,10 @@ Public Class CheckBox2
                     Panel.PlotCalcGMSIsInstalled = PanelPlus.InstalledEnum.Installed
                 Catch ex As Exception
                     MsgBox(Lang("CheckBox2.CheckBox2_CheckedChanged.MsgBox.WriteFileGMSAlert"), MsgBoxStyle.Critical, "PlotCalc")
+                    ' Nothing was installed, so the box is unticked again without another pass here.
+                    InstallForm.IsInitialized = False
+                    Checked = False
+                    InstallForm.IsInitialized = True
                 End Try
             Else 'Удаление plotcalc.gms
                 Try
