@@ -360,8 +360,7 @@ Public Class Localization
     End Sub
 
     ''' <summary>
-    ''' Replaces Lang with a new set of 21 entries under the same keys as the other subs, followed
-    ''' by the count check.
+    ''' Fills Lang with the Slovenian texts under the same keys, followed by the count check.
     ''' </summary>
     Public Shared Sub SL()
         Lang = New Dictionary(Of String, String)(Capacity)
