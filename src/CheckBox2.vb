@@ -34,7 +34,8 @@ Public Class CheckBox2
                     Panel.PlotCalcGMSIsInstalled = PanelPlus.InstalledEnum.Installed
                 Catch ex As Exception
                     MsgBox(Lang("CheckBox2.CheckBox2_CheckedChanged.MsgBox.WriteFileGMSAlert"), MsgBoxStyle.Critical, "PlotCalc")
-                    ' Nothing was installed, so the box is unticked again without another pass here.
+                    ' The file wasn't written, so the box is unticked again; with IsInitialized cleared, this
+                    ' handler doesn't run again as an uninstall.
                     InstallForm.IsInitialized = False
                     Checked = False
                     InstallForm.IsInitialized = True
